@@ -24,9 +24,9 @@ Public Class Site
         Throw New TimeoutException("The site did not start; its logs are in .run/")
     End Sub
 
-    ' The one message that the loopback SMTP server kept for this address, or Nothing.
+    ' The one message that the loopback SMTP server kept with this address in its To header, or Nothing.
     Public Shared Function MailTo(ByVal address As String) As String
-        Return Directory.GetFiles(Path.Combine(Root, "mail", "new")).Select(AddressOf File.ReadAllText).SingleOrDefault(Function(m) m.Contains(address))
+        Return Directory.GetFiles(Path.Combine(Root, "mail", "new")).Select(AddressOf File.ReadAllText).SingleOrDefault(Function(m) m.Contains(vbLf & "To: " & address))
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
