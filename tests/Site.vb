@@ -36,7 +36,7 @@ End Class
 
 ' Drives the site by HTTP as a browser does, keeping its cookies.
 Public Class Browser
-    Private ReadOnly Client As New HttpClient(New HttpClientHandler With {.CookieContainer = New CookieContainer}) With {.BaseAddress = New Uri("http://127.0.0.1:8080/")}
+    Private ReadOnly Client As New HttpClient(New HttpClientHandler With {.CookieContainer = New CookieContainer}) With {.BaseAddress = New Uri("http://127.0.0.1:" & If(Environment.GetEnvironmentVariable("PORT"), "8080") & "/")}
     Public Html As String
     Public Url As Uri
 
