@@ -9,18 +9,19 @@ Public Class SendTests
         "Module$cboMaterialType", "Customer will supply", "Module$txtMaterialThickness", "3", "Module$cboMaterialThickness", "Millimeters",
         "Module$txtToleranceNeeded", "0.1", "Module$cboMathData", "No data, sample part only", "Module$txtComments", "Rush"}
 
-    Private Shared Function OpenFormFor(ByVal address As String) As Browser
+    ' Stores the address in the settings, then posts the filled form with the given fields on top.
+    Private Shared Function PostFilledFormFor(ByVal address As String, ByVal ParamArray fields As String()) As Browser
         Dim browser As New Browser
         OptionsTests.SetEmail(browser, address)
         browser.Open("Default.aspx?tabid=1")
+        browser.Post(Filled.Concat(fields).ToArray())
         Return browser
     End Function
 
     <Fact>
     Public Sub SubmitMailsEncodedQuoteAndThanks()
         Dim address As String = Guid.NewGuid().ToString("N") & "@example.com"
-        Dim browser As Browser = OpenFormFor(address)
-        browser.Post(Filled.Concat({"Module$btnSubmit", "Submit"}).ToArray())
+        Dim browser As Browser = PostFilledFormFor(address, "Module$btnSubmit", "Submit")
         Assert.Contains("Thank you for submitting this report.", browser.Html)
         Assert.DoesNotContain("Module_pnlForm", browser.Html)
         Dim mail As String = Site.MailTo(address)
@@ -34,8 +35,7 @@ Public Class SendTests
     <Fact>
     Public Sub ListLeftOnSelectIsRefusedAndNothingSent()
         Dim address As String = Guid.NewGuid().ToString("N") & "@example.com"
-        Dim browser As Browser = OpenFormFor(address)
-        browser.Post(Filled.Concat({"Module$cboMathData", "Select...", "Module$btnSubmit", "Submit"}).ToArray())
+        Dim browser As Browser = PostFilledFormFor(address, "Module$cboMathData", "Select...", "Module$btnSubmit", "Submit")
         Assert.Matches("<span id=""Module_CustomValidator6"" style=""color:Red;"">", browser.Html)
         Assert.Contains("Module_pnlForm", browser.Html)
         Assert.Null(Site.MailTo(address))
@@ -44,8 +44,7 @@ Public Class SendTests
     <Fact>
     Public Sub Button1MailsQuoteAndGoesHome()
         Dim address As String = Guid.NewGuid().ToString("N") & "@example.com"
-        Dim browser As Browser = OpenFormFor(address)
-        browser.Post(Filled.Concat({"Module$Button1", "Submit and go home"}).ToArray())
+        Dim browser As Browser = PostFilledFormFor(address, "Module$Button1", "Submit and go home")
         Assert.Equal("/Default.aspx?tabid=28", browser.Url.PathAndQuery)
         Assert.Contains("Subject: ZENMETIX Website Quote", Site.MailTo(address))
     End Sub
