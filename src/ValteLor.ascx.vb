@@ -85,7 +85,7 @@ Public Class ValteLor
     ''' </summary>
     Private Sub SendMail()
 
-        Dim toMail As String = "quote@metalworks.example"
+        Dim fromMail As String = "quote@metalworks.example"
         Dim subject As String = "ZENMETIX Website Quote"
         Dim body As String
 
@@ -112,7 +112,7 @@ Public Class ValteLor
         body += "<b>Math Data:</b> " & HttpUtility.HtmlEncode(Me.cboMathData.SelectedItem.Text) & "<br>"
         body += "<b>Additional Comments:</b> " & HttpUtility.HtmlEncode(Me.txtComments.Text) & "<br>"
 
-        DotNetNuke.Globals.SendNotification(toMail, EMailAddress, "", subject, body, "", "html", "")
+        DotNetNuke.Globals.SendNotification(fromMail, EMailAddress, "", subject, body, "", "html", "")
 
         ' On the btnSubmit path, this message replaces the hidden form. Button1 redirects right
         ' after, so its users never see it.
